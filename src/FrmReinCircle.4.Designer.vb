@@ -1,0 +1,4 @@
+Partial Class FrmReinCircle
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class FrmReinCircle
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class FrmSkirt
+    Inherits System.Windows.Forms.Form
+
+End Class
