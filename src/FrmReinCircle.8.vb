@@ -79,7 +79,7 @@ Partial Public Class FrmReinCircle
 
             ' Image.FromFile throws if the picture is missing from the Pictures folder under the
             ' startup path. The same applies to the other roof types.
-            PictureBox1.Image = Image.FromFile(Application.StartupPath + "\Pictures\加强环锥顶.bmp") '显示图片
+            PictureBox1.Image = Image.FromFile(Application.StartupPath + "/Pictures/加强环锥顶.bmp") '显示图片
         End If
     End Sub
 
@@ -97,7 +97,7 @@ Partial Public Class FrmReinCircle
             CobLsteel.Visible = True
 
 
-            PictureBox1.Image = Image.FromFile(Application.StartupPath + "\Pictures\加强环拱顶.bmp") '显示图片
+            PictureBox1.Image = Image.FromFile(Application.StartupPath + "/Pictures/加强环拱顶.bmp") '显示图片
 
         End If
     End Sub
@@ -118,7 +118,7 @@ Partial Public Class FrmReinCircle
             CobLsteel.Visible = False
 
 
-            PictureBox1.Image = Image.FromFile(Application.StartupPath + "\Pictures\加强环平顶.bmp") '显示图片
+            PictureBox1.Image = Image.FromFile(Application.StartupPath + "/Pictures/加强环平顶.bmp") '显示图片
 
         End If
     End Sub

@@ -109,9 +109,9 @@ Partial Public Class FrmSkirt
             If SkirtL(0) < HBot(0) Then
                 ' FromFile throws if the bitmap is absent from the Pictures folder under the
                 ' start-up path.
-                PictureBox1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pictures\锥顶短.bmp")
+                PictureBox1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Pictures/锥顶短.bmp")
             Else
-                PictureBox1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pictures\锥顶.bmp")
+                PictureBox1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Pictures/锥顶.bmp")
             End If
         End If
 
@@ -141,9 +141,9 @@ Partial Public Class FrmSkirt
                 HBot(0) = HBot(0) + HBot(i)
             Next
             If SkirtL(0) < HBot(0) Then
-                PictureBox1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pictures\拱顶短.bmp")
+                PictureBox1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Pictures/拱顶短.bmp")
             Else
-                PictureBox1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pictures\拱顶.bmp")
+                PictureBox1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Pictures/拱顶.bmp")
             End If
         End If
     End Sub
@@ -174,9 +174,9 @@ Partial Public Class FrmSkirt
                 HBot(0) = HBot(0) + HBot(i)
             Next
             If SkirtL(0) < HBot(0) Then
-                PictureBox1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pictures\平顶短.bmp")
+                PictureBox1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Pictures/平顶短.bmp")
             Else
-                PictureBox1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pictures\平顶.bmp")
+                PictureBox1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Pictures/平顶.bmp")
             End If
         End If
     End Sub

@@ -7,24 +7,26 @@ Module ModuleForm
 	Public CheckError(15) As String
 
     ''' <summary>
-    ''' The program's start: the main window when license.ini's second line is the password for
-    ''' the date stored in its first line, as FrmReg checks it; the registration window otherwise.
+    ''' The program's start: runs the window StartForm chooses.
     ''' </summary>
     Public Sub Main()
-        Dim registered As Boolean = False
+        Application.Run(StartForm())
+    End Sub
+
+    ''' <summary>
+    ''' The main window when license.ini's second line is the password for the date stored in its
+    ''' first line, as FrmReg checks it; the registration window otherwise.
+    ''' </summary>
+    Public Function StartForm() As Form
         Try
             Dim lines() As String = IO.File.ReadAllLines(Application.StartupPath() + "\license.ini")
             Dim days As Long = DateDiff("d", CDate("2010-1-1 20:33:55"), CDate(StrPass(lines(0))))
-            registered = (CLng(lines(1)) = Password(GetHardDiskID() + days))
+            If CLng(lines(1)) = Password(GetHardDiskID() + days) Then Return FrmMain1
         Catch ex As Exception
         End Try
-        If registered Then
-            Application.Run(FrmMain1)
-        Else
-            Application.Run(FrmReg1)
-        End If
-    End Sub
-	
+        Return FrmReg1
+    End Function
+
     ''' <summary>
     ''' Returns sname unchanged when flag is True and an empty string otherwise, typed as Object.
     ''' </summary>

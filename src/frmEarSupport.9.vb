@@ -76,7 +76,7 @@ Partial Public Class FrmEarSupport
             Label135.Visible = True
             CobLsteel.Visible = True
             ' Image.FromFile throws if the picture is missing from the Pictures folder.
-            PictureBox1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pictures\耳座锥顶.bmp")
+            PictureBox1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Pictures/耳座锥顶.bmp")
         End If
     End Sub
 
@@ -91,7 +91,7 @@ Partial Public Class FrmEarSupport
             TxtNbeam.Visible = True
             Label135.Visible = True
             CobLsteel.Visible = True
-            PictureBox1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pictures\耳座拱顶.bmp")
+            PictureBox1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Pictures/耳座拱顶.bmp")
         End If
     End Sub
 
@@ -109,7 +109,7 @@ Partial Public Class FrmEarSupport
             TxtNbeam.Visible = False
             Label135.Visible = False
             CobLsteel.Visible = False
-            PictureBox1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pictures\耳座平顶.bmp")
+            PictureBox1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Pictures/耳座平顶.bmp")
         End If
     End Sub
 

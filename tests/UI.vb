@@ -1,0 +1,62 @@
+Imports System.Collections.Concurrent
+Imports System.Threading
+
+<Assembly: CollectionBehavior(CollectionBehavior.CollectionPerAssembly)>
+
+''' <summary>
+''' Runs test code on one long-lived STA thread, as the program runs all its windows on one thread,
+''' and closes message boxes that the code under test opens.
+''' </summary>
+Module UI
+    Private ReadOnly Work As New BlockingCollection(Of Action)
+    Private ReadOnly Worker As Thread = StartWorker()
+    ''' <summary>The captions of the message boxes closed by the last Run.</summary>
+    Public Boxes As New List(Of String)
+
+    Private Function StartWorker() As Thread
+        Dim t As New Thread(Sub()
+                                For Each a As Action In Work.GetConsumingEnumerable()
+                                    a()
+                                Next
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.IsBackground = True
+        t.Start()
+        Return t
+    End Function
+
+    ''' <summary>Runs the action on the UI thread; a message box it opens is closed after a moment.</summary>
+    Public Sub Run(ByVal action As Action)
+        Dim failure As Exception = Nothing
+        Dim done As New ManualResetEventSlim()
+        Work.Add(Sub()
+                     Boxes.Clear()
+                     Dim closer As New Windows.Forms.Timer With {.Interval = 100}
+                     AddHandler closer.Tick, Sub()
+                                                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                                     If f.GetType().Name.Contains("MessageBox") Then
+                                                         Boxes.Add(f.Text)
+                                                         f.Close()
+                                                     End If
+                                                 Next
+                                             End Sub
+                     closer.Start()
+                     Try
+                         action()
+                         Application.DoEvents()
+                     Catch ex As Exception
+                         failure = ex
+                     Finally
+                         closer.Dispose()
+                         done.Set()
+                     End Try
+                 End Sub)
+        done.Wait()
+        If failure IsNot Nothing Then Throw New Exception("on the UI thread: " & failure.Message, failure)
+    End Sub
+
+    ''' <summary>The program's folder, where it reads and writes its files.</summary>
+    Public Function StartupFile(ByVal name As String) As String
+        Return Path.Combine(Application.StartupPath, name)
+    End Function
+End Module
