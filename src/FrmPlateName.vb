@@ -1,5 +1,5 @@
 ''' <summary>
-''' Shows how the shell plates are named: one picture from the Pictures folder.
+''' Shows the flat roof types that CobPLname lists (序号 …): one picture from the Pictures folder.
 ''' </summary>
 Public Class FrmPlateName
     Inherits System.Windows.Forms.Form
@@ -7,7 +7,7 @@ Public Class FrmPlateName
     Friend WithEvents PictureBox1 As New PictureBox
 
     Public Sub New()
-        Me.New("钢板命名", "仓壳钢板命名")
+        Me.New("平顶型式", "平顶型式")
     End Sub
 
     Protected Sub New(ByVal picture As String, ByVal title As String)
@@ -21,12 +21,12 @@ Public Class FrmPlateName
 End Class
 
 ''' <summary>
-''' Shows how the cone segments are named.
+''' Shows the cone roof types.
 ''' </summary>
 Public Class FrmConeName
     Inherits FrmPlateName
 
     Public Sub New()
-        MyBase.New("锥体命名", "锥体分段命名")
+        MyBase.New("锥顶型式", "锥顶型式")
     End Sub
 End Class

@@ -6,22 +6,22 @@
 -- show (FillCob reverses the list).
 BEGIN TRANSACTION;
 
-CREATE TABLE 钢板 (材料类别 TEXT, 材料名称 TEXT, 最小厚度 REAL, 最大厚度 REAL,
-  许用应力20 REAL, 许用应力100 REAL, 许用应力150 REAL, 许用应力200 REAL, 许用应力250 REAL,
-  许用应力300 REAL, 许用应力350 REAL, 弹性模量20 REAL, 弹性模量100 REAL, 弹性模量150 REAL,
-  弹性模量200 REAL, 弹性模量250 REAL, 密度 REAL, 厚度负偏差 REAL, 屈服强度 REAL, 使用标准 TEXT);
-CREATE TABLE 铝板 (材料类别 TEXT, 材料名称 TEXT, 最小厚度 REAL, 最大厚度 REAL,
-  许用应力20 REAL, 许用应力65 REAL, 许用应力100 REAL, 许用应力150 REAL, 许用应力200 REAL,
-  弹性模量25 REAL, 弹性模量50 REAL, 弹性模量100 REAL, 弹性模量125 REAL, 弹性模量150 REAL,
-  弹性模量175 REAL, 弹性模量200 REAL, 弹性模量250 REAL, 密度 REAL, 厚度负偏差 REAL, 屈服强度 REAL);
-CREATE TABLE 松散物料参数 (名称 TEXT, 堆积密度 REAL, 真密度 REAL, 内摩擦角 REAL, 壁面摩擦角 REAL, 安息角 REAL);
-CREATE TABLE 接管 (接管规格 TEXT, 接管外径 REAL);
-CREATE TABLE 角钢 (规格 TEXT, 截面积 REAL);
-CREATE TABLE 扁钢 (名称 TEXT, 截面系数 REAL);
-CREATE TABLE 槽钢 (名称 TEXT, 截面系数 REAL);
-CREATE TABLE 工字钢 (名称 TEXT, 截面系数 REAL);
-CREATE TABLE 地脚螺栓 (螺栓规格 TEXT, Lk REAL, B REAL, C REAL, A REAL, D REAL, L3 REAL, DeltG REAL, DeltC REAL,
-  DeltZ REAL, L1 REAL, L5 REAL, L4 REAL, d2 REAL, d3 REAL, d4 REAL, M REAL, CM REAL);
+CREATE TABLE 钢板 (材料类别 TEXT, 材料名称 TEXT, 最小厚度 DOUBLE, 最大厚度 DOUBLE,
+  许用应力20 DOUBLE, 许用应力100 DOUBLE, 许用应力150 DOUBLE, 许用应力200 DOUBLE, 许用应力250 DOUBLE,
+  许用应力300 DOUBLE, 许用应力350 DOUBLE, 弹性模量20 DOUBLE, 弹性模量100 DOUBLE, 弹性模量150 DOUBLE,
+  弹性模量200 DOUBLE, 弹性模量250 DOUBLE, 密度 DOUBLE, 厚度负偏差 DOUBLE, 屈服强度 DOUBLE, 使用标准 TEXT);
+CREATE TABLE 铝板 (材料类别 TEXT, 材料名称 TEXT, 最小厚度 DOUBLE, 最大厚度 DOUBLE,
+  许用应力20 DOUBLE, 许用应力65 DOUBLE, 许用应力100 DOUBLE, 许用应力150 DOUBLE, 许用应力200 DOUBLE,
+  弹性模量25 DOUBLE, 弹性模量50 DOUBLE, 弹性模量100 DOUBLE, 弹性模量125 DOUBLE, 弹性模量150 DOUBLE,
+  弹性模量175 DOUBLE, 弹性模量200 DOUBLE, 弹性模量250 DOUBLE, 密度 DOUBLE, 厚度负偏差 DOUBLE, 屈服强度 DOUBLE);
+CREATE TABLE 松散物料参数 (名称 TEXT, 堆积密度 DOUBLE, 真密度 DOUBLE, 内摩擦角 DOUBLE, 壁面摩擦角 DOUBLE, 安息角 DOUBLE);
+CREATE TABLE 接管 (接管规格 TEXT, 接管外径 DOUBLE);
+CREATE TABLE 角钢 (规格 TEXT, 截面积 DOUBLE);
+CREATE TABLE 扁钢 (名称 TEXT, 截面系数 DOUBLE);
+CREATE TABLE 槽钢 (名称 TEXT, 截面系数 DOUBLE);
+CREATE TABLE 工字钢 (名称 TEXT, 截面系数 DOUBLE);
+CREATE TABLE 地脚螺栓 (螺栓规格 TEXT, Lk DOUBLE, B DOUBLE, C DOUBLE, A DOUBLE, D DOUBLE, L3 DOUBLE, DeltG DOUBLE, DeltC DOUBLE,
+  DeltZ DOUBLE, L1 DOUBLE, L5 DOUBLE, L4 DOUBLE, d2 DOUBLE, d3 DOUBLE, d4 DOUBLE, M DOUBLE, CM DOUBLE);
 
 -- 钢板, stainless and 0Cr13: allowable stress GB 150-1998 表4-3 (GB/T 4237 hot-rolled, 2~60 mm, lower row),
 -- E GB 150 附录 (austenitic 195/189/186/183/179 GPa; high-Cr 201/194/190/186/183 GPa), Rp0.2 GB/T 4237,

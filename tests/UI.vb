@@ -60,3 +60,43 @@ Module UI
         Return Path.Combine(Application.StartupPath, name)
     End Function
 End Module
+
+''' <summary>Opens each silo form as the main window does and closes it afterwards.</summary>
+Module Silo
+    Public Sub EachForm(ByVal check As Action(Of Object))
+        For Each f As Form In New Form() {New FrmSkirt, New FrmEarSupport, New FrmReinCircle}
+            f.Show()
+            Try
+                check(f)
+            Finally
+                f.Close()
+            End Try
+        Next
+    End Sub
+
+    ''' <summary>The form's control of that name, late bound as the tests use it.</summary>
+    Public Function C(ByVal f As Form, ByVal name As String) As Object
+        Return f.Controls.Find(name, True)(0)
+    End Function
+
+    ''' <summary>The texts of a list's items.</summary>
+    Public Function ItemsOf(ByVal box As ComboBox) As String()
+        Return box.Items.Cast(Of Object).Select(Function(x) x.ToString()).ToArray()
+    End Function
+
+    ''' <summary>Clicks a button as a user does, on its tab page.</summary>
+    Public Sub Press(ByVal button As Button)
+        Dim page As Control = button.Parent
+        While Not TypeOf page Is TabPage
+            page = page.Parent
+        End While
+        DirectCast(page.Parent, TabControl).SelectedTab = page
+        button.PerformClick()
+    End Sub
+
+    ''' <summary>Selects an item by its text, as a user picking it from the list.</summary>
+    Public Sub Pick(ByVal box As ComboBox, ByVal item As String)
+        box.SelectedIndex = box.Items.IndexOf(item)
+        Assert.Equal(item, box.Text)
+    End Sub
+End Module
