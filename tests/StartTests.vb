@@ -30,3 +30,26 @@ Public Class StartTests
                End Sub)
     End Sub
 End Class
+
+Public Class MainWindowTests
+
+    <Fact>
+    Public Sub MainWindowOpensEachSiloFormAndComesBack()
+        UI.Run(Sub()
+                   FrmMain1.Show()
+                   For Each button As Button In {FrmMain1.BtnSkirt, FrmMain1.BtnEarSupport, FrmMain1.BtnReinCircle}
+                       button.PerformClick()
+                       Assert.False(FrmMain1.Visible)
+                       Dim silo As Form = Application.OpenForms.Cast(Of Form).Single(Function(x) x.Visible)
+                       C(silo, "Button7").PerformClick()
+                       Assert.True(FrmMain1.Visible)
+                       Assert.True(silo.IsDisposed)
+                   Next
+                   FrmMain1.BtnSkirt.PerformClick()
+                   Assert.False(FrmMain1.Visible)
+                   FrmSkirt1.Close()
+                   Assert.True(FrmMain1.Visible)
+                   FrmMain1.Hide()
+               End Sub)
+    End Sub
+End Class

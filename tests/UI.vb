@@ -94,6 +94,24 @@ Module Silo
         button.PerformClick()
     End Sub
 
+    ''' <summary>
+    ''' Types the inputs into the form, one "Name=value" a line: Checked for radio buttons and check
+    ''' boxes, an item's text for lists, the text for boxes; "|" stands for a new line in a RichTextBox.
+    ''' </summary>
+    Public Sub Fill(ByVal f As Form, ByVal inputs As String)
+        For Each line As String In inputs.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+            Dim pair() As String = line.Trim().Split({"="c}, 2)
+            Dim target As Object = C(f, pair(0))
+            If TypeOf target Is ButtonBase Then
+                target.Checked = CBool(pair(1))
+            ElseIf TypeOf target Is ComboBox AndAlso target.DropDownStyle = ComboBoxStyle.DropDownList Then
+                Pick(target, pair(1))
+            Else
+                target.Text = pair(1).Replace("|", vbLf)
+            End If
+        Next
+    End Sub
+
     ''' <summary>Selects an item by its text, as a user picking it from the list.</summary>
     Public Sub Pick(ByVal box As ComboBox, ByVal item As String)
         box.SelectedIndex = box.Items.IndexOf(item)
