@@ -84,19 +84,24 @@ Module Silo
         Return box.Items.Cast(Of Object).Select(Function(x) x.ToString()).ToArray()
     End Function
 
-    ''' <summary>Clicks a button as a user does, on its tab page.</summary>
-    Public Sub Press(ByVal button As Button)
-        Dim page As Control = button.Parent
+    ''' <summary>Shows the tab page that holds the control, as a user turning to it.</summary>
+    Public Sub Reveal(ByVal target As Control)
+        Dim page As Control = target.Parent
         While Not TypeOf page Is TabPage
             page = page.Parent
         End While
         DirectCast(page.Parent, TabControl).SelectedTab = page
+    End Sub
+
+    ''' <summary>Clicks a button as a user does, on its tab page.</summary>
+    Public Sub Press(ByVal button As Button)
+        Reveal(button)
         button.PerformClick()
     End Sub
 
     ''' <summary>
     ''' Types the inputs into the form, one "Name=value" a line: Checked for radio buttons and check
-    ''' boxes, an item's text for lists, the text for boxes; "|" stands for a new line in a RichTextBox.
+    ''' boxes, an item's text for lists (picked when the list holds it), the text for boxes; "|" stands for a new line in a RichTextBox.
     ''' </summary>
     Public Sub Fill(ByVal f As Form, ByVal inputs As String)
         For Each line As String In inputs.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
@@ -104,7 +109,7 @@ Module Silo
             Dim target As Object = C(f, pair(0))
             If TypeOf target Is ButtonBase Then
                 target.Checked = CBool(pair(1))
-            ElseIf TypeOf target Is ComboBox AndAlso target.DropDownStyle = ComboBoxStyle.DropDownList Then
+            ElseIf TypeOf target Is ComboBox AndAlso target.Items.Contains(pair(1)) Then
                 Pick(target, pair(1))
             Else
                 target.Text = pair(1).Replace("|", vbLf)
