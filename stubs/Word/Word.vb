@@ -119,7 +119,7 @@ Namespace Global.Microsoft.Office.Interop.Word
 
     Public Class Range
         Private ReadOnly Doc As Document
-        Private ReadOnly Para As Paragraph
+        Friend ReadOnly Para As Paragraph
         Public Property Text As String = ""
         Public Property Font As New Font
         Public ReadOnly Property InlineShapes As New InlineShapes
@@ -195,7 +195,7 @@ Namespace Global.Microsoft.Office.Interop.Word
         ''' <summary>The table takes the place of the range's paragraph if that is still open and empty, else goes at the end.</summary>
         Public Function Add(ByVal Range As Range, ByVal NumRows As Integer, ByVal NumColumns As Integer) As Table
             Dim tbl As New Table(NumRows, NumColumns)
-            If Doc.Pending Is Nothing OrElse Doc.Pending.Target IsNot Doc.Paragraphs.Last OrElse Range IsNot Doc.Paragraphs.Last.Range OrElse Range.Text <> "" Then Doc.Flush()
+            If Doc.Pending Is Nothing OrElse Doc.Pending.Target IsNot Range.Para OrElse Range.Text <> "" Then Doc.Flush()
             Doc.Pending = AddressOf tbl.Html
             Return tbl
         End Function
