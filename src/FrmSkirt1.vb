@@ -95,7 +95,8 @@ Partial Public Class FrmSkirt
             HBot = DataArray(RichHbot)
             Dim i As Integer
             ' The segment lengths are added into element 0, so the arrays must hold at least
-            ' Nskirt + 1 and NBot + 1 elements. A count of zero leaves element 0 unchanged.
+            ' Nskirt + 1 and NBot + 1 elements. A count of zero leaves the totals at 0.
+            SkirtL(0) = 0
             For i = 1 To Nskirt
                 SkirtL(0) = SkirtL(0) + SkirtL(i)
             Next
@@ -132,6 +133,7 @@ Partial Public Class FrmSkirt
             SkirtL = DataArray(RichSkirt)
             HBot = DataArray(RichHbot)
             Dim i As Integer
+            SkirtL(0) = 0
             For i = 1 To Nskirt
                 SkirtL(0) = SkirtL(0) + SkirtL(i)
             Next
@@ -165,6 +167,7 @@ Partial Public Class FrmSkirt
             SkirtL = DataArray(RichSkirt)
             HBot = DataArray(RichHbot)
             Dim i As Integer
+            SkirtL(0) = 0
             For i = 1 To Nskirt
                 SkirtL(0) = SkirtL(0) + SkirtL(i)
             Next

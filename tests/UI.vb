@@ -25,8 +25,12 @@ Module UI
         Return t
     End Function
 
-    ''' <summary>Runs the action on the UI thread; a message box it opens is closed after a moment.</summary>
-    Public Sub Run(ByVal action As Action)
+    ''' <summary>
+    ''' Runs the action on the UI thread; a message box it opens is closed after a moment, and an open
+    ''' or save dialog it opens (Mono's DialogForm) is answered with filePath typed into its file name
+    ''' box; a save needs a path not taken yet, as the question to replace a file is closed unanswered.
+    ''' </summary>
+    Public Sub Run(ByVal action As Action, Optional ByVal filePath As String = Nothing)
         Dim failure As Exception = Nothing
         Dim done As New ManualResetEventSlim()
         Work.Add(Sub()
@@ -37,6 +41,9 @@ Module UI
                                                      If f.GetType().Name.Contains("MessageBox") Then
                                                          Boxes.Add(f.Text)
                                                          f.Close()
+                                                     ElseIf f.GetType().Name = "DialogForm" Then
+                                                         f.Controls.OfType(Of ComboBox).Single(Function(b) b.DropDownStyle = ComboBoxStyle.DropDown).Text = filePath
+                                                         DirectCast(f.AcceptButton, Button).PerformClick()
                                                      End If
                                                  Next
                                              End Sub
