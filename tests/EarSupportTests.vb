@@ -23,7 +23,7 @@ Public Class EarSupportTests
                    Assert.Contains("Q = " & Math.Round(Qear, 2), ear.RichResults.Text)
                    Assert.True(ear.Button2.Enabled)
                    ear.Button2.PerformClick()
-                   Dim report As String = File.ReadAllText(New DirectoryInfo(StartupFile("Reports")).GetFiles("*.html").OrderBy(Function(x) x.LastWriteTimeUtc).Last().FullName)
+                   Dim report As String = LatestReport()
                    Assert.Contains("每个耳座的实际载荷 Q = " & Qear.ToString("f2") & " KN", report)
                    ear.Close()
                End Sub)
@@ -42,5 +42,10 @@ Public Class EarSupportTests
                    shown.Close()
                    ear.Close()
                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SaveWritesTheInputFileAndOpenReadsItBack()
+        Silo.SaveAndOpen(Of FrmEarSupport)(Inputs, StartupFile("水泥仓.lcE"))
     End Sub
 End Class

@@ -3,12 +3,6 @@ Imports Microsoft.Office.Interop
 ''' <summary>生成报告: the report each form writes through ModuleWord into the Word stand-in's document.</summary>
 Public Class ReportTests
 
-    ''' <summary>The text of the document the last report wrote.</summary>
-    Private Function LatestReport() As String
-        Dim folder As New DirectoryInfo(StartupFile("Reports"))
-        Return File.ReadAllText(folder.GetFiles("*.html").OrderBy(Function(x) x.LastWriteTimeUtc).Last().FullName)
-    End Function
-
     <Fact>
     Public Sub RedTextRunsUntilRecoverBlack()
         Dim doc As Word.Document = CType(CreateObject("Word.Application"), Word.Application).Documents.Add()
@@ -35,6 +29,29 @@ Public Class ReportTests
                    Assert.Contains("<span style=""color:red"">组合应力σr1 = " & Sigr1.ToString("F2"), html)
                    Assert.Contains("<td>" & SigTheta(3).ToString("F2") & "</td>", html)
                    ring.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SkirtReportsInChineseAndEnglishHoldTheCalculatedFigures()
+        UI.AnswerYes = True
+        UI.Run(Sub()
+                   Dim skirt As FrmSkirt = SkirtTests.CementSiloForm()
+                   skirt.Button5.PerformClick()
+                   skirt.Button2.PerformClick()
+                   Dim html As String = LatestReport()
+                   Assert.Contains("水泥筒仓", html)
+                   Assert.Contains("|My| = " & ModuleVariable.My.ToString("F2") & " Nmm", html)
+                   Assert.Contains("<td>" & SigTheta(4).ToString("F2") & "</td>", html)
+                   Assert.DoesNotContain("color:red", html)
+                   ' Button8 (the English report) is hidden in the designer: shown here only to be pressed.
+                   skirt.Button8.Visible = True
+                   skirt.Button8.PerformClick()
+                   html = LatestReport()
+                   Assert.Contains("Design Report for Silo", html)
+                   Assert.Contains("|My| = " & ModuleVariable.My.ToString("F2") & " Nmm", html)
+                   Assert.Contains("<td>" & SigTheta(4).ToString("F2") & "</td>", html)
+                   skirt.Close()
                End Sub)
     End Sub
 End Class

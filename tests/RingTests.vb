@@ -137,4 +137,9 @@ Public Class RingTests
                    ring.Close()
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub SaveWritesTheInputFileAndOpenReadsItBack()
+        Silo.SaveAndOpen(Of FrmReinCircle)(Silo4000, StartupFile("水泥仓.lcR"))
+    End Sub
 End Class

@@ -6,7 +6,7 @@ Public Class SkirtTests
     ''' openings, a two-segment Q345R cone (half angle 30°, DN200 outlet) and a Q245R cone roof
     ''' (rise 20°, 8 mm) with 24 [12.6 ribs, on a Q245R base ring with 16 M30 bolts, at 50 °C.
     ''' </summary>
-    Private Const CementSilo As String = "
+    Friend Const CementSilo As String = "
         TxtProject=水泥筒仓
         TxtDesigner=张工
         TxtEquipNum=V-101
@@ -79,7 +79,7 @@ Public Class SkirtTests
         CobMatGai=Q245R
         CobMat=水泥"
 
-    Private Shared Function CementSiloForm() As FrmSkirt
+    Friend Shared Function CementSiloForm() As FrmSkirt
         Dim skirt As New FrmSkirt
         skirt.Show()
         Silo.Fill(skirt, CementSilo)
@@ -173,24 +173,7 @@ Public Class SkirtTests
 
     <Fact>
     Public Sub SaveWritesTheInputFileAndOpenReadsItBack()
-        Dim path As String = StartupFile("水泥筒仓.lcS")
-        File.Delete(path)
-        UI.Run(Sub()
-                   Dim saved As FrmSkirt = CementSiloForm()
-                   saved.Button3.PerformClick()
-                   Assert.Equal(StrLock("水泥筒仓"), File.ReadLines(path).First())
-                   Dim opened As New FrmSkirt
-                   opened.Show()
-                   opened.Button6.PerformClick()
-                   Assert.Empty(UI.Boxes)
-                   For Each line As String In CementSilo.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
-                       Dim name As String = line.Trim().Split("="c)(0)
-                       Assert.Equal(name & "=" & C(saved, name).Text, name & "=" & C(opened, name).Text)
-                   Next
-                   saved.Close()
-                   opened.Close()
-               End Sub, path)
-        File.Delete(path)
+        Silo.SaveAndOpen(Of FrmSkirt)(CementSilo, StartupFile("水泥筒仓.lcS"))
     End Sub
 
     <Fact>

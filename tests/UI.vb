@@ -12,6 +12,8 @@ Module UI
     Private ReadOnly Worker As Thread = StartWorker()
     ''' <summary>The captions of the message boxes closed by the last Run.</summary>
     Public Boxes As New List(Of String)
+    ''' <summary>Set by a test whose next Run must answer a Yes/No message box with Yes, not close it.</summary>
+    Public AnswerYes As Boolean
 
     Private Function StartWorker() As Thread
         Dim t As New Thread(Sub()
@@ -40,7 +42,8 @@ Module UI
                                                  For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
                                                      If f.GetType().Name.Contains("MessageBox") Then
                                                          Boxes.Add(f.Text)
-                                                         f.Close()
+                                                         ' The first button is Yes (or OK) on Mono's message box.
+                                                         If AnswerYes Then f.Controls.OfType(Of Button).First().PerformClick() Else f.Close()
                                                      ElseIf f.GetType().Name = "DialogForm" Then
                                                          f.Controls.OfType(Of ComboBox).Single(Function(b) b.DropDownStyle = ComboBoxStyle.DropDown).Text = filePath
                                                          DirectCast(f.AcceptButton, Button).PerformClick()
@@ -55,6 +58,7 @@ Module UI
                          failure = ex
                      Finally
                          closer.Dispose()
+                         AnswerYes = False
                          done.Set()
                      End Try
                  End Sub)
@@ -65,6 +69,12 @@ Module UI
     ''' <summary>The program's folder, where it reads and writes its files.</summary>
     Public Function StartupFile(ByVal name As String) As String
         Return Path.Combine(Application.StartupPath, name)
+    End Function
+
+    ''' <summary>The text of the last report the Word stand-in wrote (Reports/WordReport-N.html, N counting up).</summary>
+    Public Function LatestReport() As String
+        Dim reports = New DirectoryInfo(StartupFile("Reports")).GetFiles("WordReport-*.html")
+        Return File.ReadAllText(reports.OrderBy(Function(x) CInt(x.Name.Split("-"c, "."c)(1))).Last().FullName)
     End Function
 End Module
 
@@ -122,6 +132,32 @@ Module Silo
                 target.Text = pair(1).Replace("|", vbLf)
             End If
         Next
+    End Sub
+
+    ''' <summary>
+    ''' 保存 (Button3) writes the filled form's input file at path; 打开 (Button6) reads it into a new form,
+    ''' which must then show every input as typed.
+    ''' </summary>
+    Public Sub SaveAndOpen(Of T As {Form, New})(ByVal inputs As String, ByVal path As String)
+        File.Delete(path)
+        UI.Run(Sub()
+                   Dim saved As New T
+                   saved.Show()
+                   Fill(saved, inputs)
+                   C(saved, "Button3").PerformClick()
+                   Assert.True(File.Exists(path))
+                   Dim opened As New T
+                   opened.Show()
+                   C(opened, "Button6").PerformClick()
+                   Assert.Empty(UI.Boxes)
+                   For Each line As String In inputs.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+                       Dim name As String = line.Trim().Split("="c)(0)
+                       Assert.Equal(name & "=" & C(saved, name).Text, name & "=" & C(opened, name).Text)
+                   Next
+                   saved.Close()
+                   opened.Close()
+               End Sub, path)
+        File.Delete(path)
     End Sub
 
     ''' <summary>Selects an item by its text, as a user picking it from the list.</summary>
