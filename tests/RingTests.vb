@@ -102,22 +102,23 @@ Public Class RingTests
 
     <Fact>
     Public Sub CheckSizeComparesConeSegmentsWithTheCone()
-        UI.Run(Sub()
-                   Dim ring As New FrmReinCircle
-                   ring.Show()
-                   Silo.Fill(ring, Silo4000)
-                   Silo.Press(ring.Button9)
-                   Dim check As FrmCheckBot = Application.OpenForms.OfType(Of FrmCheckBot).Single()
-                   Assert.Equal({"3464.1", "高度正常"}, {check.TxtHbotall.Text, check.Label5.Text})
-                   check.Close()
-                   ring.RichHbot.Text = "1800" & vbLf & "1200"
-                   Silo.Press(ring.Button9)
-                   check = Application.OpenForms.OfType(Of FrmCheckBot).Single()
-                   Assert.Equal({"3000", "高度不匹配"}, {check.TxtHbot0.Text, check.Label5.Text})
-                   Assert.Equal({"料仓计算"}, UI.Boxes.ToArray())
-                   check.Close()
-                   ring.Close()
-               End Sub)
+        For Each form As Form In {New FrmReinCircle, New FrmEarSupport}
+            UI.Run(Sub()
+                       form.Show()
+                       Silo.Fill(form, "TxtDi=4000" & vbLf & "TxtBotTheta=30" & vbLf & "TxtNbot=2" & vbLf & "RichHbot=1800|1664.1" & vbLf & "CobTopTube=DN100-A" & vbLf & "CobBotTube=无接管")
+                       Silo.Press(C(form, "Button9"))
+                       Dim check As FrmCheckBot = Application.OpenForms.OfType(Of FrmCheckBot).Single()
+                       Assert.Equal({"3464.1", "高度正常"}, {check.TxtHbotall.Text, check.Label5.Text})
+                       check.Close()
+                       C(form, "RichHbot").Text = "1800" & vbLf & "1200"
+                       Silo.Press(C(form, "Button9"))
+                       check = Application.OpenForms.OfType(Of FrmCheckBot).Single()
+                       Assert.Equal({"3000", "高度不匹配"}, {check.TxtHbot0.Text, check.Label5.Text})
+                       Assert.Equal({"料仓计算"}, UI.Boxes.ToArray())
+                       check.Close()
+                       form.Close()
+                   End Sub)
+        Next
     End Sub
 
     <Fact>
