@@ -253,12 +253,13 @@ Partial Public Class FrmEarSupport
             Txtdeltntop.Text = StrPass(sr.ReadLine())
             TxtCtop.Text = StrPass(sr.ReadLine())
             TxtNbeam.Text = StrPass(sr.ReadLine())
-            TxtWbeam.Text = StrPass(sr.ReadLine())
+            Dim StrWbeam As String = StrPass(sr.ReadLine())
             ' By this point temperature and top thickness are already loaded, so the CobMattop
             ' handler can compute Etop, SigtopA and Routop if it fires.
             CobMattop.Text = StrPass(sr.ReadLine())
             CobSteelStyle.Text = StrPass(sr.ReadLine())
             CobSteelID.Text = StrPass(sr.ReadLine())
+            TxtWbeam.Text = StrWbeam
             CobLsteel.Text = StrPass(sr.ReadLine())
             ChBjiaogang.Checked = StrPass(sr.ReadLine())
             TxtJiaoL1.Text = StrPass(sr.ReadLine())

@@ -248,7 +248,7 @@ Partial Public Class FrmReinCircle
                 Txtdeltntop.Text = StrPass(sr1.ReadLine)
                 TxtCtop.Text = StrPass(sr1.ReadLine)
                 TxtNbeam.Text = StrPass(sr1.ReadLine)
-                TxtWbeam.Text = StrPass(sr1.ReadLine)
+                Dim StrWbeam As String = StrPass(sr1.ReadLine)
 
                 ' Loaded after TxtTemp and Txtdeltntop. If this text selects a list item,
                 ' CobMattop_SelectedIndexChanged runs and needs both, or it stops with a prompt.
@@ -256,6 +256,7 @@ Partial Public Class FrmReinCircle
 
                 CobSteelStyle.Text = StrPass(sr1.ReadLine)
                 CobSteelID.Text = StrPass(sr1.ReadLine)
+                TxtWbeam.Text = StrWbeam
                 CobLsteel.Text = StrPass(sr1.ReadLine)
 
                 ChBjiaogang.Checked = CType(StrPass(sr1.ReadLine), Boolean)

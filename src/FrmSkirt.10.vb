@@ -373,10 +373,11 @@ Partial Public Class FrmSkirt
             TxtCtop.Text = StrPass(sr.ReadLine())
 
             TxtNbeam.Text = StrPass(sr.ReadLine())
-            TxtWbeam.Text = StrPass(sr.ReadLine())
+            Dim StrWbeam As String = StrPass(sr.ReadLine())
             CobMattop.Text = StrPass(sr.ReadLine())
             CobSteelStyle.Text = StrPass(sr.ReadLine())
             CobSteelID.Text = StrPass(sr.ReadLine())
+            TxtWbeam.Text = StrWbeam
             CobLsteel.Text = StrPass(sr.ReadLine())
             ChBjiaogang.Checked = StrPass(sr.ReadLine())
             TxtJiaoL1.Text = StrPass(sr.ReadLine())

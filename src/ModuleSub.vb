@@ -176,36 +176,36 @@ Module ModuleSub
         ' Only a value strictly above the allowed value is reported as failing. An equal value
         ' takes the second branch.
         If value > Avalue Then
-            rich.AppendText(PName & " = " & value.ToString & " MPa > 许用值 = " & Avalue.ToString + " MPa 不合格！" & Chr(13))
+            rich.AppendText(PName & " = " & value.ToString & " MPa > 许用值 = " & Avalue.ToString + " MPa 不合格！" & vbCrLf)
         Else
-            rich.AppendText(PName & " = " & value.ToString & " MPa < 许用值 = " & Avalue.ToString + " MPa" & Chr(13))
+            rich.AppendText(PName & " = " & value.ToString & " MPa < 许用值 = " & Avalue.ToString + " MPa" & vbCrLf)
         End If
     End Sub
     Sub OutPutCheckDelt(ByVal rich As System.Windows.Forms.RichTextBox, ByVal PName As String, ByVal value As Double, ByVal Avalue As Double)
         If value > Avalue Then
-            rich.AppendText(PName & " = " & value.ToString & " mm > 设计值 = " & Avalue.ToString + " mm 需要增加厚度！" & Chr(13))
+            rich.AppendText(PName & " = " & value.ToString & " mm > 设计值 = " & Avalue.ToString + " mm 需要增加厚度！" & vbCrLf)
         Else
-            rich.AppendText(PName & " = " & value.ToString & " mm < 设计值 = " & Avalue.ToString + " mm 合格" & Chr(13))
+            rich.AppendText(PName & " = " & value.ToString & " mm < 设计值 = " & Avalue.ToString + " mm 合格" & vbCrLf)
         End If
     End Sub
 
     Sub OutPutData(ByVal rich As System.Windows.Forms.RichTextBox, ByVal PName As String, ByVal value As Double, ByVal unit As String)
-        rich.AppendText(PName & " = " & value.ToString + " " + unit & Chr(13))
+        rich.AppendText(PName & " = " & value.ToString + " " + unit & vbCrLf)
     End Sub
 
     Sub OutPutString(ByVal rich As System.Windows.Forms.RichTextBox, ByVal PName As String)
-        rich.AppendText(PName & Chr(13))
+        rich.AppendText(PName & vbCrLf)
     End Sub
     Sub OutPut(ByVal rich As System.Windows.Forms.RichTextBox, ByVal PName As String, ByVal value As String)
-        rich.AppendText(PName & " = " & value & Chr(13))
+        rich.AppendText(PName & " = " & value & vbCrLf)
     End Sub
 
     Sub OutPutXiaoYu(ByVal rich As System.Windows.Forms.RichTextBox, ByVal PName As String, ByVal value As String)
-        rich.AppendText(PName & " < " & value & Chr(13))
+        rich.AppendText(PName & " < " & value & vbCrLf)
     End Sub
 
     Sub OutPutDaYu(ByVal rich As System.Windows.Forms.RichTextBox, ByVal PName As String, ByVal value As String)
-        rich.AppendText(PName & " > " & value & Chr(13))
+        rich.AppendText(PName & " > " & value & vbCrLf)
     End Sub
 
 End Module

@@ -20,7 +20,8 @@ Public Class EarSupportTests
                    Dim q As Double = (m0 * 9.81 / (0.83 * 4) + 4 * MmaxJJ / (4 * 4600)) / 1000
                    Assert.Equal(q, Qear, 6)
                    Assert.Equal(q * (250 - 90) / 1000, MLear, 6)
-                   Assert.Contains("Q = " & Math.Round(Qear, 2), ear.RichResults.Text)
+                   ' Each result stands on a line of its own.
+                   Assert.Contains("每个耳座的实际载荷 Q = " & Math.Round(Qear, 2) & " KN", ear.RichResults.Lines)
                    Assert.True(ear.Button2.Enabled)
                    ear.Button2.PerformClick()
                    Dim report As String = LatestReport()

@@ -173,7 +173,8 @@ Public Class SkirtTests
 
     <Fact>
     Public Sub SaveWritesTheInputFileAndOpenReadsItBack()
-        Silo.SaveAndOpen(Of FrmSkirt)(CementSilo, StartupFile("水泥筒仓.lcS"))
+        ' A typed section modulus (输入截面模数) comes back too.
+        Silo.SaveAndOpen(Of FrmSkirt)(CementSilo.Replace("CobSteelStyle=槽钢", "CobSteelStyle=输入截面模数").Replace("CobSteelID=[12.6", "TxtWbeam=9000"), StartupFile("水泥筒仓.lcS"))
     End Sub
 
     <Fact>
