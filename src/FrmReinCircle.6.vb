@@ -23,9 +23,15 @@ Partial Public Class FrmReinCircle
             sfile = SaveFileDialog1.FileName
         End If
 
-        ' File.CreateText replaces any existing file of that name. It sits outside the Try, so an
-        ' error while opening the file is not caught by the handler below.
-        Dim sw As IO.StreamWriter = IO.File.CreateText(sfile)
+        ' File.CreateText replaces any existing file of that name. An error while opening the
+        ' file is reported here and nothing is written.
+        Dim sw As IO.StreamWriter = Nothing
+        Try
+            sw = IO.File.CreateText(sfile)
+        Catch Exp As Exception
+            MsgBox(Exp.ToString)
+            Exit Sub
+        End Try
 
         ' The file has no field names: each value is identified only by its line position. Adding,
         ' removing or reordering a WriteLine shifts every later field, so anything that reads
