@@ -200,6 +200,8 @@ Partial Public Class FrmReinCircle
             ReLTop = CalReL(MatNameTopID, RaBFe)
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Me.Cursor = System.Windows.Forms.Cursors.Default
+            Exit Sub
         End Try
 
         '-----对铝板的要求--------
@@ -1021,7 +1023,7 @@ Partial Public Class FrmReinCircle
 
         MaxSigZL = 0
         For Hh = Nskirt + 1 To Nskirt + Nmain
-            SigZLII(Hh) = ((SigZten(Hh)) ^ 2 + (SigTheta(Hh)) ^ 2 + SigZten(Hh) * SigTheta(Hh)) ^ 0.5
+            SigZLII(Hh) = ((SigZten(Hh)) ^ 2 + (SigTheta(Hh)) ^ 2 - SigZten(Hh) * SigTheta(Hh)) ^ 0.5
             SigZLII(Hh) = Round(SigZLII(Hh), 3)
             If SigZLII(Hh) > MaxSigZL Then MaxSigZL = SigZLII(Hh)
         Next
@@ -1302,7 +1304,7 @@ Partial Public Class FrmReinCircle
 
         '如果Q大于0取两种材料许用应力的小值；否则取仓体的临界应力
         If Qbot > 0 Then SiglinkA = Math.Min(SigBotAN(1), SigMainAN(1)) Else SiglinkA = SigMainCr(Nskirt + 1)
-        Acbot = Math.Abs(Qbot) / SiglinkA * WeldFi
+        Acbot = Math.Abs(Qbot) / (SiglinkA * WeldFi)
         ' This is the area both shells provide within their effective widths Bc and Bn. If the
         ' required area Acbot exceeds it, the shortfall is reported as the extra ring area needed.
         AcbotReal = Bcbot1 * Delte(Nskirt + 1) + Bnbot * DelteBot(1)
@@ -1489,8 +1491,13 @@ Partial Public Class FrmReinCircle
         MmaxJJ = Mmaxhh
         Deltern = Delte(Nloc)
         Dorn = Di + 2 * Deltn(Nloc)
-        D1rn = Dorn + 2 * Delt1nrn
-        Delt1rn = Delt1nrn - Cmain
+        If ChBdianban.Checked = True Then
+            D1rn = Dorn + 2 * Delt1nrn
+            Delt1rn = Delt1nrn - Cmain
+        Else
+            D1rn = Dorn
+            Delt1rn = 0
+        End If
         '
         Lsrn = 1.1 * (Dorn * Deltern) ^ 0.5
         Lsirn = 1.1 * (D1rn * Delt1rn) ^ 0.5
