@@ -397,16 +397,18 @@ Partial Public Class FrmSkirt
             CobBoltID.Text = StrPass(sr.ReadLine())
             TxtNBolt.Text = StrPass(sr.ReadLine())
 
-            CobMatJin.Text = StrPass(sr.ReadLine())
+            Dim sMatJin As String = StrPass(sr.ReadLine())
             TxtNJin.Text = StrPass(sr.ReadLine())
             TxtLkJin.Text = StrPass(sr.ReadLine())
             TxtL2Jin.Text = StrPass(sr.ReadLine())
             TxtDeltJin.Text = StrPass(sr.ReadLine())
+            CobMatJin.Text = sMatJin
 
             RaBFen.Checked = StrPass(sr.ReadLine())
             RaBHuan.Checked = StrPass(sr.ReadLine())
-            CobMatGai.Text = StrPass(sr.ReadLine())
+            Dim sMatGai As String = StrPass(sr.ReadLine())
             TxtDeltGai.Text = StrPass(sr.ReadLine())
+            CobMatGai.Text = sMatGai
             Txtd3.Text = StrPass(sr.ReadLine())
             TxtL3.Text = StrPass(sr.ReadLine())
             ChBDian.Checked = StrPass(sr.ReadLine())
