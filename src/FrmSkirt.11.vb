@@ -12,7 +12,12 @@ Partial Public Class FrmSkirt
         If SaveF.ShowDialog() = DialogResult.Cancel Then Exit Sub
         Dim Str = SaveF.FileName
         Dim writer As System.IO.StreamWriter
-        writer = System.IO.File.CreateText(Str)
+        Try
+            writer = System.IO.File.CreateText(Str)
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+            Exit Sub
+        End Try
         ' The line order is the file layout. Adding, removing or reordering a field shifts every
         ' value written after it.
         Try
