@@ -813,7 +813,8 @@ Partial Public Class FrmSkirt
 
         ' ChBRib decides more than the base ring formulas. It also decides whether sections 15 to
         ' 17 (bolts, ribs, cover plate) are written at all, and how the weld and summary headings
-        ' are numbered below: 18 and 19 with ribs, 15 and 16 without.
+        ' are numbered below: 18 and 19 with ribs and SigBolt > 0, 16 and 17 with ribs and
+        ' SigBolt <= 0, 15 and 16 without.
         If ChBRib.Checked = True Then
             InsertTextNotB("基础环外边缘到裙座外壁面距离 b = " & bBase.ToString & " mm", newdoc)
             InsertTextNotB("筋板间最大间距 L = " & Lbase.ToString & " mm", newdoc)
@@ -977,10 +978,12 @@ Partial Public Class FrmSkirt
 
         '第18、15部分：圆筒与裙座连接焊缝计算###############################################
         InsertEnter(newdoc)
-        ' This heading number depends only on ChBRib, not on the SigBolt branch above. With ribs
-        ' and SigBolt <= 0, sections 16 and 17 are not written, but this heading still reads 18.
-        If ChBRib.Checked = True Then
+        ' This heading number depends on ChBRib and on the SigBolt branch above. With ribs
+        ' and SigBolt <= 0, sections 16 and 17 are not written, so this heading reads 16.
+        If ChBRib.Checked = True And SigBolt > 0 Then
             InsertTextBold("18. 仓壳圆筒与裙座连接焊缝计算：", newdoc)
+        ElseIf ChBRib.Checked = True Then
+            InsertTextBold("16. 仓壳圆筒与裙座连接焊缝计算：", newdoc)
         Else
             InsertTextBold("15. 仓壳圆筒与裙座连接焊缝计算：", newdoc)
         End If
@@ -1038,9 +1041,11 @@ Partial Public Class FrmSkirt
 
         ' Keep this numbering in step with the weld heading above and the ChBRib test that writes
         ' sections 15 to 17.
-        If ChBRib.Checked = True Then
+        If ChBRib.Checked = True And SigBolt > 0 Then
             '第19部分：载荷汇总##################################################################
             InsertTextBold("19. 设备质量汇总：", newdoc)
+        ElseIf ChBRib.Checked = True Then
+            InsertTextBold("17. 设备质量汇总：", newdoc)
 
         Else
 
