@@ -68,7 +68,7 @@ Partial Public Class FrmSkirt
                 ' 用一个表格说明筒体分段数量、长度、设计壁厚，从上到下依次编号
                 ModuleWordE.MatTableE("(1).筒体分段数据：", MatNameMain, MainL, DeltnMain, Nmain, doc, wordApp)
                 ModuleWordE.MatTableE("(2).裙座分段数据：", MatNameSkirt, SkirtL, DeltnSkirt, Nskirt, doc, wordApp)
-                ModuleWordE.InsertTextNotBE("(3).裙座半顶角：" & AngleSkirt.ToString & " °", doc)
+                ModuleWordE.InsertTextNotBE("裙座半顶角：" & AngleSkirt.ToString & " °", doc)
                 ModuleWordE.MatTableE("(3).锥体分段数据：", MatNameBot, Hbot, DeltnBot, Nbot, doc, wordApp)
                 ModuleWordE.InsertTextNotBE("锥体半顶角：" & BotTheta2.ToString & " °", doc)
 
@@ -708,9 +708,12 @@ Partial Public Class FrmSkirt
                 End If
 
                 ModuleWord.InsertEnter(doc)
-                ' The heading number depends only on ChBRib: 18 with ribs, 15 without.
-                If ChBRib.Checked = True Then
+                ' The heading number follows the sections written above: 18 with ribs and SigBolt > 0,
+                ' 16 with ribs only, 15 without.
+                If ChBRib.Checked = True And SigBolt > 0 Then
                     ModuleWordE.InsertTextBoldE("18. 仓壳圆筒与裙座连接焊缝计算：", doc)
+                ElseIf ChBRib.Checked = True Then
+                    ModuleWordE.InsertTextBoldE("16. 仓壳圆筒与裙座连接焊缝计算：", doc)
                 Else
                     ModuleWordE.InsertTextBoldE("15. 仓壳圆筒与裙座连接焊缝计算：", doc)
 
