@@ -224,7 +224,7 @@ Module ModuleAccess
                 reader.Close()
                 If temp = 1 Then
                     delt = 4.5
-                    sqlstr = "select 材料名称 from " & Table & " where 材料类别 = ? and 最小厚度 <= " & delt.ToString & " and 最大厚度 >= " & delt.ToString
+                    sqlstr = "select 材料名称 from " & Table & " where 材料类别 = ? and 最小厚度 <= " & delt.ToString(InvariantCulture) & " and 最大厚度 >= " & delt.ToString(InvariantCulture)
                     cmd = New OleDbCommand(sqlstr, conn)
                     cmd.Parameters.AddWithValue("材料类别", MatOld)
                     reader = cmd.ExecuteReader()
@@ -446,15 +446,18 @@ Module ModuleAccess
         ' bound parameter.
         SqlStr = "select " & TitleSigT & " from " & Table & " where " & TitleMaterial & " = ?"
         conn.Open()
-        da = New OleDbCommand(SqlStr, conn)
-        da.Parameters.AddWithValue(TitleMaterial, Material)
-        reader = da.ExecuteReader()
-        reader.Read()
-        ' Only the first matching row is used. With no matching row, or a null value, Item(0)
-        ' cannot supply the Double and the call fails.
-        Num = reader.Item(0)
-        reader.Close()
-        conn.Close()
+        Try
+            da = New OleDbCommand(SqlStr, conn)
+            da.Parameters.AddWithValue(TitleMaterial, Material)
+            reader = da.ExecuteReader()
+            reader.Read()
+            ' Only the first matching row is used. With no matching row, or a null value, Item(0)
+            ' cannot supply the Double and the call fails.
+            Num = reader.Item(0)
+            reader.Close()
+        Finally
+            conn.Close()
+        End Try
         Return Num
     End Function
 
@@ -587,7 +590,7 @@ Module ModuleAccess
         E20s(6) = ReadData("弹性模量175", "材料名称", CobBox, "铝板")
         E20s(7) = ReadData("弹性模量200", "材料名称", CobBox, "铝板")
         E20s(8) = ReadData("弹性模量250", "材料名称", CobBox, "铝板")
-        Ts(1) = 20
+        Ts(1) = 25
         Ts(2) = 50
         Ts(3) = 100
         Ts(4) = 125
@@ -704,19 +707,22 @@ Module ModuleAccess
         ConnString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\jb4735.mdb"
         Conn = New OleDbConnection(ConnString)
         Conn.Open()
-        ' Each column is read with its own query on one open connection. Only the first row for
-        ' the bolt size is used.
-        For i = 1 To 17
-            TempString = BoltValueString(i)
-            Boltsql = "select " & TempString & " from 地脚螺栓 where 螺栓规格 = ?"
-            Boltda = New OleDbCommand(Boltsql, Conn)
-            Boltda.Parameters.AddWithValue("螺栓规格", BoltID)
-            Boltreader = Boltda.ExecuteReader()
-            Boltreader.Read()
-            Bolt(i) = Boltreader.Item(0)
-            Boltreader.Close()
-        Next
-        Conn.Close()
+        Try
+            ' Each column is read with its own query on one open connection. Only the first row for
+            ' the bolt size is used.
+            For i = 1 To 17
+                TempString = BoltValueString(i)
+                Boltsql = "select " & TempString & " from 地脚螺栓 where 螺栓规格 = ?"
+                Boltda = New OleDbCommand(Boltsql, Conn)
+                Boltda.Parameters.AddWithValue("螺栓规格", BoltID)
+                Boltreader = Boltda.ExecuteReader()
+                Boltreader.Read()
+                Bolt(i) = Boltreader.Item(0)
+                Boltreader.Close()
+            Next
+        Finally
+            Conn.Close()
+        End Try
         ' The mapping is by position only. Slot n of the column list feeds the nth assignment
         ' here.
         BoltLkJin = Bolt(1)
