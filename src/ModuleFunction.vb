@@ -24,7 +24,8 @@ Module ModuleFunction
 		q0T1 = QT * Math.Pow(T1, 2)
 		
 		' Each band is a fifth-degree polynomial fit, and a value exactly on a boundary takes the
-		' lower band. Above 30000 no band matches and KESAI stays 0.
+		' lower band. Above 30000 the value at 30000 is used.
+		If q0T1 > 30000 Then q0T1 = 30000
 		If q0T1 <= 10 Then
 			KESAI = 1.47
 		ElseIf q0T1 <= 100 And q0T1 >= 10 Then 
