@@ -18,11 +18,12 @@ Module ModuleSub
         Else
             Dim InputValue As Double
             Try
-                ' Parsing follows the current culture. Text that is not a number shows a message
-                ' and returns 0, but it does not set Txterror.
+                ' Parsing follows the current culture. Text that is not a number shows a message,
+                ' sets Txterror and returns 0.
                 InputValue = CDbl(Txt.Text)
             Catch exx As Exception
                 MsgBox("输入数据有误，可能是非数字！", , "料仓计算")
+                Txterror = True
                 InputValue = 0
             End Try
             InputTxt = InputValue
@@ -82,14 +83,14 @@ Module ModuleSub
     '指数形式输出
     Function CalOutputE(ByVal a As Double, ByVal n As Integer) As String
         Dim a1 As Double, i As Integer, Power As Integer
-        For i = 1 To 50
+        For i = -48 To 50
             a1 = a / 10 ^ (i - 1)
-            If a1 >= 1 And a1 < 10 Then
+            If Math.Abs(a1) >= 1 And Math.Abs(a1) < 10 Then
                 Power = i - 1
                 Exit For
             End If
         Next i
-        CalOutputE = Math.Round(a1, n).ToString & "E+" & Power.ToString
+        CalOutputE = Math.Round(a1, n).ToString & If(Power < 0, "E", "E+") & Power.ToString
     End Function
 
     '加入说明文字数据传递
@@ -129,7 +130,12 @@ Module ModuleSub
         If Text.Text = "" Then
             MsgBox("请输入设计温度数值！")
         Else
-            Temp = CDbl(Text.Text)
+            Try
+                Temp = CDbl(Text.Text)
+            Catch ex As Exception
+                MsgBox("请输入设计温度数值！")
+                Return Nothing
+            End Try
             Select Case Mat
                 Case "Q235B"
                     'Q235(A3)钢板的弹性模量
