@@ -517,6 +517,9 @@ Partial Public Class FrmSkirt
                 mIIbot(1) = mIIbot(1) + mbotII(i)
             Next i
         Else
+            For i = 1 To Nskirt
+                mIIbot(i) = 0
+            Next i
             For i = 1 To NBot
                 mIIbot(Nskirt - i + 1) = mbotII(i)
             Next i
@@ -1210,7 +1213,7 @@ Partial Public Class FrmSkirt
         '计算合成轴向拉应力及校核
         For i = Nskirt + 1 To Nmain + Nskirt
             ' Combined stress from the axial tension and the hoop stress of the same segment.
-            SigZLII(i) = (SigZten(i) ^ 2 + SigTheta(i) ^ 2 + SigZten(i) * SigTheta(i)) ^ 0.5
+            SigZLII(i) = (SigZten(i) ^ 2 + SigTheta(i) ^ 2 - SigZten(i) * SigTheta(i)) ^ 0.5
             SigZLII(i) = Math.Round(SigZLII(i), 3)
 
             If SigZLII(i) > MaxSigZL Then MaxSigZL = SigZLII(i)
@@ -1515,7 +1518,7 @@ Partial Public Class FrmSkirt
         Else
             SiglinkA = SigMainCr(Nskirt + 1)
         End If
-        Acbot = (Math.Abs(Qbot) / SiglinkA) * WeldFi
+        Acbot = (Math.Abs(Qbot) / SiglinkA) / WeldFi
         AcbotReal = Bcbot1 * Delte(Nskirt + 1) + Bnbot * DelteBot(1) + Bcbot2 * Delte(Nskirt)
 
         OutPut(RichResults, ">>>>>>>>>>>>>>>>>>>>>> = =", "锥体与仓体连接部分计算：")
