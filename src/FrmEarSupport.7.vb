@@ -29,9 +29,14 @@ Partial Public Class FrmEarSupport
         If SaveFileDialogl.ShowDialog = DialogResult.Cancel Then Exit Sub
         straa = SaveFileDialogl.FileName
         Dim sw As System.IO.StreamWriter
-        ' CreateText overwrites an existing file of the same name. It runs before the Try, so its
-        ' exceptions reach the caller rather than the message box.
-        sw = System.IO.File.CreateText(straa)
+        ' CreateText overwrites an existing file of the same name. An error while opening the file
+        ' is shown and nothing is written.
+        Try
+            sw = System.IO.File.CreateText(straa)
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+            Exit Sub
+        End Try
         Try
             sw.WriteLine(StrLock(Me.TxtProject.Text))
             sw.WriteLine(StrLock(Me.TxtDesigner.Text))
