@@ -188,6 +188,8 @@ Partial Public Class FrmEarSupport
             ReLTop = CalReL(MatNameTopID, RaBFe)
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Me.Cursor = System.Windows.Forms.Cursors.Default
+            Exit Sub
         End Try
 
         '-----对铝板的要求--------
@@ -1009,7 +1011,7 @@ Partial Public Class FrmEarSupport
 
         MaxSigZL = 0
         For Hh = Nskirt + 1 To Nskirt + Nmain
-            SigZLII(Hh) = ((SigZten(Hh)) ^ 2 + (SigTheta(Hh)) ^ 2 + SigZten(Hh) * SigTheta(Hh)) ^ 0.5
+            SigZLII(Hh) = ((SigZten(Hh)) ^ 2 + (SigTheta(Hh)) ^ 2 - SigZten(Hh) * SigTheta(Hh)) ^ 0.5
             SigZLII(Hh) = Round(SigZLII(Hh), 3)
             If SigZLII(Hh) > MaxSigZL Then MaxSigZL = SigZLII(Hh)
         Next
@@ -1290,7 +1292,7 @@ Partial Public Class FrmEarSupport
 
         '如果Q大于0取两种材料许用应力的小值；否则取仓体的临界应力
         If Qbot > 0 Then SiglinkA = Math.Min(SigBotAN(1), SigMainAN(1)) Else SiglinkA = SigMainCr(Nskirt + 1)
-        Acbot = Math.Abs(Qbot) / SiglinkA * WeldFi
+        Acbot = Math.Abs(Qbot) / (SiglinkA * WeldFi)
         ' This is the area both shells provide within their effective widths Bc and Bn. If the
         ' required area Acbot exceeds it, the shortfall is reported as the extra ring area needed.
         AcbotReal = Bcbot1 * Delte(Nskirt + 1) + Bnbot * DelteBot(1)
