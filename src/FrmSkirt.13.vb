@@ -205,7 +205,7 @@ Partial Public Class FrmSkirt
         MatTable("(1).筒体分段数据：", MatNameMain, MainL, DeltnMain, Nmain, newdoc, ObjApp)
 
         MatTable("(2).裙座分段数据：", MatNameSkirt, SkirtL, DeltnSkirt, Nskirt, newdoc, ObjApp)
-        InsertTextNotB("(3).裙座半顶角：" & AngleSkirt.ToString & " °", newdoc)
+        InsertTextNotB("裙座半顶角：" & AngleSkirt.ToString & " °", newdoc)
         MatTable("(3).锥体分段数据：", MatNameBot, HBot, DeltnBot, NBot, newdoc, ObjApp)
         InsertTextNotB("锥体半顶角：" & BotTheta2.ToString & " °", newdoc)
 
