@@ -87,9 +87,9 @@ Module ModuleAccess
         Dim conn As New OleDbConnection(ConnString)
         Dim sqlstr, sqlstr2 As String
         conn.Open()
-        ' The thickness is written into the SQL with the current culture's ToString, so the
-        ' database must accept that number format.
-        sqlstr = "select 材料名称 from " & Table & " where 材料类别 = ? and 最小厚度 <= " & delt.ToString & " and 最大厚度 >= " & delt.ToString
+        ' The thickness is written into the SQL with the invariant culture's ToString, so a
+        ' fraction always has a decimal point.
+        sqlstr = "select 材料名称 from " & Table & " where 材料类别 = ? and 最小厚度 <= " & delt.ToString(InvariantCulture) & " and 最大厚度 >= " & delt.ToString(InvariantCulture)
         Dim cmd As New OleDbCommand(sqlstr, conn)
         ' OleDb binds "?" placeholders by position, so the parameter name here has no effect. Only
         ' the category is bound; the table name and the thickness are pasted into the SQL text.
@@ -180,7 +180,7 @@ Module ModuleAccess
         Dim conn As New OleDbConnection(ConnString)
         Dim sqlstr, sqlstr2 As String
         conn.Open()
-        sqlstr = "select 材料名称 from " & Table & " where 材料类别 = ? and 最小厚度 <= " & delt.ToString & " and 最大厚度 >= " & delt.ToString
+        sqlstr = "select 材料名称 from " & Table & " where 材料类别 = ? and 最小厚度 <= " & delt.ToString(InvariantCulture) & " and 最大厚度 >= " & delt.ToString(InvariantCulture)
         Dim cmd As New OleDbCommand(sqlstr, conn)
         cmd.Parameters.AddWithValue("材料类别", MatOld)
         Dim reader As OleDbDataReader
