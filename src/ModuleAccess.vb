@@ -469,14 +469,17 @@ Module ModuleAccess
         Dim TempString As String, Member As String
         SqlStr = "select " & TitleSigT & " from " & Table & " where " & TitleMaterial & " = ?"
         conn.Open()
-        da = New OleDbCommand(SqlStr, conn)
-        da.Parameters.AddWithValue(TitleMaterial, Material)
-        reader = da.ExecuteReader()
-        reader.Read()
-        ' This works like ReadData but returns the first matching value as text.
-        Member = reader.Item(0)
-        reader.Close()
-        conn.Close()
+        Try
+            da = New OleDbCommand(SqlStr, conn)
+            da.Parameters.AddWithValue(TitleMaterial, Material)
+            reader = da.ExecuteReader()
+            reader.Read()
+            ' This works like ReadData but returns the first matching value as text.
+            Member = reader.Item(0)
+            reader.Close()
+        Finally
+            conn.Close()
+        End Try
         Return Member
     End Function
 
