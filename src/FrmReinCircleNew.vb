@@ -410,10 +410,11 @@ Partial Public Class FrmReinCircle
 
         '包括顶部与锥底部的所有分段长度及质量
         For Hg = 0 To Ntotal
-            ' m1 and m2 are cleared because later steps add into them, and some of their slots are
-            ' filled only in certain branches.
+            ' m1, m2 and mIIbot are cleared because later steps add into them, and some of their
+            ' slots are filled only in certain branches or by fewer cone segments than a run before.
             m1(Hg) = 0
             m2(Hg) = 0
+            mIIbot(Hg) = 0
         Next
         For Hg = 1 To NBot
             mIIbot(NBot - Hg + 1) = mbotII(Hg)
