@@ -20,6 +20,9 @@ Public Class EarSupportTests
                    Dim q As Double = (m0 * 9.81 / (0.83 * 4) + 4 * MmaxJJ / (4 * 4600)) / 1000
                    Assert.Equal(q, Qear, 6)
                    Assert.Equal(q * (250 - 90) / 1000, MLear, 6)
+                   ' Combined shell stress and junction area as on the ring form.
+                   Assert.Equal(Math.Sqrt(SigZten(3) ^ 2 + SigTheta(3) ^ 2 - SigZten(3) * SigTheta(3)), SigZLII(3), 3)
+                   Assert.True(Acbot > Math.Abs(Qbot) / SiglinkA)
                    ' Each result stands on a line of its own.
                    Assert.Contains("每个耳座的实际载荷 Q = " & Math.Round(Qear, 2) & " KN", ear.RichResults.Lines)
                    Assert.True(ear.Button2.Enabled)

@@ -73,9 +73,29 @@ Public Class RingTests
                    ' δe = 10 − 2 − 0.3 = 7.7 mm, σθ = Ph·(D + δe)/(2δe) = 6.715 MPa.
                    Assert.Equal(0.0258, PhII(3), 4)
                    Assert.Equal(6.715, SigTheta(3), 3)
+                   ' Combined stress √(σz² + σθ² − σz·σθ) of shell course 1.
+                   Assert.Equal(Math.Sqrt(SigZten(3) ^ 2 + SigTheta(3) ^ 2 - SigZten(3) * SigTheta(3)), SigZLII(3), 3)
+                   ' A weld factor of 0.85 asks for more junction area than the bare stress does.
+                   Assert.True(Acbot > Math.Abs(Qbot) / SiglinkA)
                    Assert.True(ring.Button2.Enabled)
                    Assert.Contains("环形支座计算", ring.RichResults.Text)
                    Assert.Contains("料仓计算", UI.Boxes)
+                   ' Without the pad cylinder the ring section is the ring plate and the shell: a pad
+                   ' thickness read on an earlier run no longer counts.
+                   ring.ChBdianban.Checked = False
+                   ring.Button5.PerformClick()
+                   Dim withoutPad As Double = Sigr1
+                   ring.ChBdianban.Checked = True
+                   ring.TxtDelt1nrn.Text = "30"
+                   ring.Button5.PerformClick()
+                   ring.ChBdianban.Checked = False
+                   ring.Button5.PerformClick()
+                   Assert.Equal(withoutPad, Sigr1)
+                   ' A top plate grade the database does not hold stops the run after its message.
+                   ring.CobMattop.Text = "Q999"
+                   ring.RichResults.Clear()
+                   ring.Button5.PerformClick()
+                   Assert.DoesNotContain("环形支座计算", ring.RichResults.Text)
                    ring.Close()
                End Sub)
     End Sub

@@ -145,8 +145,25 @@ Public Class SkirtTests
                    ' Cone roof: 2.24·Di/cos70°·√(p/E) + C with E = 199500 (Q245R at 50 °C) and
                    ' p = 7850e-9·8/sin70°·1.8·9.81 + 1100·9.81/(π·4000²/4) + 400e-6 + 0.0005 = 0.0029388 MPa.
                    Assert.Equal(5.18, Math.Round(deltCaltop, 2))
+                   ' Shell course 1 combines its axial and hoop stresses as √(σz² + σθ² − σz·σθ); with a
+                   ' weld factor of 0.85 the cone junction needs more area than |Q|/[σ].
+                   Assert.Equal(Math.Sqrt(SigZten(3) ^ 2 + SigTheta(3) ^ 2 - SigZten(3) * SigTheta(3)), SigZLII(3), 3)
+                   Assert.True(Acbot > Math.Abs(Qbot) / SiglinkA)
+                   ' One cone segment on the next run: each course carries its plate and the cone once,
+                   ' and none of the two-segment cone's mass is left over.
+                   skirt.TxtNbot.Text = "1"
+                   skirt.RichHbot.Text = "3274"
+                   skirt.RichDeltnBot.Text = "10"
+                   skirt.Button5.PerformClick()
+                   Assert.InRange(m01 - Enumerable.Range(1, Ntotal).Sum(Function(i) m1steel(i)) - mbot, -1, 1)
                    skirt.Close()
                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WindPulsationFactorKeepsRisingPastItsTable()
+        ' ξ grows with q0·T1²: 450·8² = 28800 is in the last band, 450·10² = 45000 is past it.
+        Assert.True(WindKesai("B", 450, 10) >= WindKesai("B", 450, 8))
     End Sub
 
     <Fact>
