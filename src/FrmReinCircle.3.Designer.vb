@@ -1,4 +1,0 @@
-Partial Class FrmReinCircle
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Public Class FrmSkirt
-    Inherits System.Windows.Forms.Form
-
-End Class
