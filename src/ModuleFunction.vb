@@ -159,23 +159,23 @@ Module ModuleFunction
 		' Ninth-degree polynomial in hitH with constant term 0.014. Elements 0 and 10 of the
 		' coefficient array are never read.
 		Dim hit As Double
-		Dim A_Renamed(10) As Double
+		Dim Coef(10) As Double
 		hit = 0.014
-		A_Renamed(1) = 1.08372
-		A_Renamed(2) = 6.36711
-		A_Renamed(3) = - 42.7385
-		A_Renamed(4) = 158.25174
-		A_Renamed(5) = - 359.1088
-		A_Renamed(6) = 501.73611
-		A_Renamed(7) = - 421.95767
-		A_Renamed(8) = 195.93254
-		A_Renamed(9) = - 38.58025
+		Coef(1) = 1.08372
+		Coef(2) = 6.36711
+		Coef(3) = - 42.7385
+		Coef(4) = 158.25174
+		Coef(5) = - 359.1088
+		Coef(6) = 501.73611
+		Coef(7) = - 421.95767
+		Coef(8) = 195.93254
+		Coef(9) = - 38.58025
 		
 		Dim i As Integer
 		Dim result As Double
 		result = hit
 		For i = 1 To 9
-			result = result + A_Renamed(i) * Math.Pow(hitH, i)
+			result = result + Coef(i) * Math.Pow(hitH, i)
 		Next i
 		' Rounding happens before Abs, so a negative polynomial value is returned as its
 		' magnitude.
@@ -188,23 +188,23 @@ Module ModuleFunction
 		' Same ninth-degree form as WindFizi with other coefficients. At hitH = 0 the constant
 		' -2.17 comes back as 2.17 after Abs.
 		Dim hit As Double
-        Dim A_Renamed(10) As Double
+        Dim Coef(10) As Double
 		hit = - 2.17
-		A_Renamed(1) = 62.81841
-		A_Renamed(2) = - 730.86071
-		A_Renamed(3) = 4588.30831
-		A_Renamed(4) = - 17211.73611
-		A_Renamed(5) = 40440.91435
-		A_Renamed(6) = - 59944.44444
-		A_Renamed(7) = 54353.50529
-		A_Renamed(8) = - 27480.15873
-		A_Renamed(9) = 5924.82363
+		Coef(1) = 62.81841
+		Coef(2) = - 730.86071
+		Coef(3) = 4588.30831
+		Coef(4) = - 17211.73611
+		Coef(5) = 40440.91435
+		Coef(6) = - 59944.44444
+		Coef(7) = 54353.50529
+		Coef(8) = - 27480.15873
+		Coef(9) = 5924.82363
 		
 		Dim i As Integer
 		Dim result As Double
 		result = hit
 		For i = 1 To 9
-			result = result + A_Renamed(i) * Math.Pow(hitH, i)
+			result = result + Coef(i) * Math.Pow(hitH, i)
 		Next i
 		result = System.Math.Abs(System.Math.Round(result, 4))
 		WindFiziOld = result
