@@ -1,13 +1,13 @@
 Module ModuleSub
 
     '输入文本输出数据
-    Function InputTxt(ByVal Txt As System.Windows.Forms.TextBox, ByVal Massage As String)
+    Function InputTxt(ByVal Txt As System.Windows.Forms.TextBox, ByVal Message As String)
         If Txt.Text = "" Then
             Txterror = True
             Dim sw1 As System.IO.StreamWriter
             sw1 = System.IO.File.AppendText(Application.StartupPath & "\数据检查.ini")
             Try
-                sw1.WriteLine(Massage)
+                sw1.WriteLine(Message)
 
             Catch ex As Exception
                 MsgBox(ex.ToString)
@@ -94,25 +94,25 @@ Module ModuleSub
     End Function
 
     '加入说明文字数据传递
-    Function DataTransfer(ByVal pToEncrypt As String, ByVal Introduction As String) As String
-        Return "------------" & Introduction & Chr(13) & Chr(10) & pToEncrypt
+    Function DataTransfer(ByVal Value As String, ByVal Introduction As String) As String
+        Return "------------" & Introduction & Chr(13) & Chr(10) & Value
     End Function
-    Function TxtTransfer(ByVal pToEncrypt As System.Windows.Forms.TextBox, ByVal Introduction As String) As String
-        Return "------------" & Introduction & Chr(13) & Chr(10) & pToEncrypt.Text
-    End Function
-    '----------------------------------------------------------------------------------
-    Function DataTransferIntro(ByVal pToEncrypt As String, ByVal Para As String, ByVal Introduction As String) As String
-        Return Para & "--" & Introduction
-    End Function
-    Function TxtTransferIntro(ByVal pToEncrypt As System.Windows.Forms.TextBox, ByVal Para As String, ByVal Introduction As String) As String
-        Return Para & "--" & Introduction
+    Function TxtTransfer(ByVal Txt As System.Windows.Forms.TextBox, ByVal Introduction As String) As String
+        Return "------------" & Introduction & Chr(13) & Chr(10) & Txt.Text
     End Function
     '----------------------------------------------------------------------------------
-    Function DataTransferValue(ByVal pToEncrypt As String, ByVal Para As String, ByVal Introduction As String) As String
-        Return Para & "=" & pToEncrypt
+    Function DataTransferIntro(ByVal Value As String, ByVal Para As String, ByVal Introduction As String) As String
+        Return Para & "--" & Introduction
     End Function
-    Function TxtTransferValue(ByVal pToEncrypt As System.Windows.Forms.TextBox, ByVal Para As String, ByVal Introduction As String) As String
-        Return Para & "=" & pToEncrypt.Text
+    Function TxtTransferIntro(ByVal Txt As System.Windows.Forms.TextBox, ByVal Para As String, ByVal Introduction As String) As String
+        Return Para & "--" & Introduction
+    End Function
+    '----------------------------------------------------------------------------------
+    Function DataTransferValue(ByVal Value As String, ByVal Para As String, ByVal Introduction As String) As String
+        Return Para & "=" & Value
+    End Function
+    Function TxtTransferValue(ByVal Txt As System.Windows.Forms.TextBox, ByVal Para As String, ByVal Introduction As String) As String
+        Return Para & "=" & Txt.Text
     End Function
     '文字加密以及解密
     Function StrLock(ByVal pToEncrypt As String) As String
