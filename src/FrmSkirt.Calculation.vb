@@ -506,6 +506,7 @@ Partial Public Class FrmSkirt
         For i = 0 To Ntotal
             m1(i) = 0
             m2(i) = 0
+            mIIbot(i) = 0
         Next
         '锥体各段接锥体顶部计算的质量mⅡi
         If Nskirt < NBot Then
@@ -517,9 +518,6 @@ Partial Public Class FrmSkirt
                 mIIbot(1) = mIIbot(1) + mbotII(i)
             Next i
         Else
-            For i = 1 To Nskirt
-                mIIbot(i) = 0
-            Next i
             For i = 1 To NBot
                 mIIbot(Nskirt - i + 1) = mbotII(i)
             Next i
