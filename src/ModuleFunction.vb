@@ -212,14 +212,17 @@ Module ModuleFunction
 	
 	'Windfi-fi函数系数-----------------------------
 	Public Function Windfi(ByVal ABC As String, ByVal Hit As Double) As Object
-        ' Power law a times Hit to the power c. B, C and D are floored at 1, 0.74 and 0.62. A has
-        ' no floor, so Hit = 0 gives 0 there.
+        ' Power law a times Hit to the power c. A, B, C and D are floored at 1.17, 1, 0.74 and
+        ' 0.62, the values at 5 m.
         Dim a As Double, b As Double, fi As Double, c As Double
 
         If ABC = "A" Then
             a = 0.794
             c = 0.24
             fi = a * Math.Pow(Hit, c)
+            If fi < 1.17 Then
+                fi = 1.17
+            End If
         ElseIf ABC = "B" Then
             a = 0.479
             c = 0.32
