@@ -165,7 +165,7 @@ Module ModuleSigCr
         Dim dd As Double, eb As Double, ec As Double
         dd = 0.00333 : eb = 0.00035 : ec = 0.00035
         Dim p As Double = 52.89178
-        If a1 >= 0.0001 Then
+        If a1 >= 0.0005 Then
             Cr = aa * System.Math.Exp(-a1 / dd) + bb * System.Math.Exp(-a1 / eb) + cc * System.Math.Exp(-a1 / ec) + p
         Else
             Cr = 2 * a1 * Et / 3
@@ -179,7 +179,7 @@ Module ModuleSigCr
         Dim dd As Double, eb As Double, ec As Double
         dd = 0.0002 : eb = 0.0002 : ec = 0.00752
         Dim p As Double = 52.6996
-        If a1 >= 0.0001 Then
+        If a1 >= 0.0005 Then
             Cr = aa * System.Math.Exp(-a1 / dd) + bb * System.Math.Exp(-a1 / eb) + cc * System.Math.Exp(-a1 / ec) + p
         Else
             Cr = 2 * a1 * Et / 3
