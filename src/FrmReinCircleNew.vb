@@ -1080,7 +1080,7 @@ Partial Public Class FrmReinCircle
         Dim Check2 As Boolean = False
         For n = 1 + Nskirt To Nmain + Nskirt
             If SigZLII(n) > SigMainAN(n - Nskirt) * WeldFi Then Check2 = True
-            OutPutCheck(RichResults, "SigZL" + n.ToString, Round(SigZLII(n), 2), Round(SigMainAN(n - Nskirt) * WeldFi * 1.2, 2))
+            OutPutCheck(RichResults, "SigZL" + n.ToString, Round(SigZLII(n), 2), Round(SigMainAN(n - Nskirt) * WeldFi, 2))
         Next
 
         OutPut(RichResults, "= = = = = = =", "轴向压缩应力：")
@@ -1273,7 +1273,7 @@ Partial Public Class FrmReinCircle
         For n = 1 To NBot
             If Sigaa(n) > SigBotAN(n) * WeldFi Then Check5 = True
 
-            OutPutCheck(RichResults, "Siga-a" + n.ToString, Round(Sigaa(n), 2), Round(SigBotAN(n) * WeldFi * 1.2, 2))
+            OutPutCheck(RichResults, "Siga-a" + n.ToString, Round(Sigaa(n), 2), Round(SigBotAN(n) * WeldFi, 2))
         Next
 
         '----------------------------------------------------------------------------------'

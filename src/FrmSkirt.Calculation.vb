@@ -1286,7 +1286,7 @@ Partial Public Class FrmSkirt
                 Check1 = True
             End If
 
-            OutPutCheck(RichResults, "SigZL" & i.ToString, Math.Round(SigZLII(i), 2), Math.Round(SigMainAN(i - Nskirt) * WeldFi * 1.2, 2))
+            OutPutCheck(RichResults, "SigZL" & i.ToString, Math.Round(SigZLII(i), 2), Math.Round(SigMainAN(i - Nskirt) * WeldFi, 2))
         Next
 
         OutPut(RichResults, "= = = = = = =", "轴向压缩应力：")
@@ -1488,7 +1488,7 @@ Partial Public Class FrmSkirt
                 CheckErrorBot = True
             End If
 
-            OutPutCheck(RichResults, "Siga-a" & i.ToString, Math.Round(Sigaa(i), 2), Math.Round(SigBotAN(i) * WeldFi * 1.2, 2))
+            OutPutCheck(RichResults, "Siga-a" & i.ToString, Math.Round(Sigaa(i), 2), Math.Round(SigBotAN(i) * WeldFi, 2))
         Next
 
         '锥体与仓体连接部分计算

@@ -23,6 +23,7 @@ Public Class EarSupportTests
                    ' Combined shell stress and junction area as on the ring form.
                    Assert.Equal(Math.Sqrt(SigZten(3) ^ 2 + SigTheta(3) ^ 2 - SigZten(3) * SigTheta(3)), SigZLII(3), 3)
                    Assert.True(Acbot > Math.Abs(Qbot) / SiglinkA)
+                   Assert.Contains("SigZL3 = " & Math.Round(SigZLII(3), 2) & " MPa < 许用值 = " & Math.Round(SigMainAN(3 - Nskirt) * WeldFi, 2) & " MPa", ear.RichResults.Lines)
                    ' Each result stands on a line of its own.
                    Assert.Contains("每个耳座的实际载荷 Q = " & Math.Round(Qear, 2) & " KN", ear.RichResults.Lines)
                    Assert.True(ear.Button2.Enabled)

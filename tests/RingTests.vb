@@ -77,6 +77,9 @@ Public Class RingTests
                    Assert.Equal(Math.Sqrt(SigZten(3) ^ 2 + SigTheta(3) ^ 2 - SigZten(3) * SigTheta(3)), SigZLII(3), 3)
                    ' A weld factor of 0.85 asks for more junction area than the bare stress does.
                    Assert.True(Acbot > Math.Abs(Qbot) / SiglinkA)
+                   ' The printed limits are the [σ]tφ that the verdicts use.
+                   Assert.Contains("SigZL3 = " & Math.Round(SigZLII(3), 2) & " MPa < 许用值 = " & Math.Round(SigMainAN(3 - Nskirt) * WeldFi, 2) & " MPa", ring.RichResults.Lines)
+                   Assert.Contains("Siga-a1 = " & Math.Round(Sigaa(1), 2) & " MPa < 许用值 = " & Math.Round(SigBotAN(1) * WeldFi, 2) & " MPa", ring.RichResults.Lines)
                    Assert.True(ring.Button2.Enabled)
                    Assert.Contains("环形支座计算", ring.RichResults.Text)
                    Assert.Contains("料仓计算", UI.Boxes)
