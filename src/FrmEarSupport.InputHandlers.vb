@@ -264,8 +264,7 @@ Partial Public Class FrmEarSupport
         DoTop = InputTxt(TxtDoTop, "仓顶中心接管")
         DoBot = InputTxt(TxtDoBot, "锥体中心接管")
         HBot = DataArray(RichHbot)
-        ' Cos and Tan take radians, so BotTheta2 is used as a radian value from here on. BotTheta
-        ' is the full cone angle.
+        ' Cos and Tan are ModuleFunction's and take degrees. BotTheta is the full cone angle.
         BotTheta2 = InputTxt(TxtBotTheta, "锥体半锥角")
         BotTheta = BotTheta2 * 2
         '======计算锥体分段长度等======

@@ -325,7 +325,7 @@ Partial Public Class FrmReinCircle
         For J As Integer = 1 To NBot
             HBot(0) += HBot(J)
             ' Slant length of one segment is its vertical height over the cosine of the
-            ' half-angle; System.Math.Cos expects radians.
+            ' half-angle; ModuleFunction.Cos takes degrees.
             HLBot(J) = HBot(J) / Cos(BotTheta2)
             HLBot(0) += HLBot(J)
         Next
