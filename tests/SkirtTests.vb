@@ -149,6 +149,7 @@ Public Class SkirtTests
                    ' weld factor of 0.85 the cone junction needs more area than |Q|/[σ].
                    Assert.Equal(Math.Sqrt(SigZten(3) ^ 2 + SigTheta(3) ^ 2 - SigZten(3) * SigTheta(3)), SigZLII(3), 3)
                    Assert.True(Acbot > Math.Abs(Qbot) / SiglinkA)
+                   Assert.Contains("SigZL3 = " & Math.Round(SigZLII(3), 2) & " MPa < 许用值 = " & Math.Round(SigMainAN(3 - Nskirt) * WeldFi, 2) & " MPa", skirt.RichResults.Lines)
                    ' One cone segment on the next run: each course carries its plate and the cone once,
                    ' and none of the two-segment cone's mass is left over.
                    skirt.TxtNbot.Text = "1"
@@ -161,9 +162,21 @@ Public Class SkirtTests
     End Sub
 
     <Fact>
-    Public Sub WindPulsationFactorKeepsRisingPastItsTable()
+    Public Sub WindFactorsHoldPastTheEndsOfTheirTables()
         ' ξ grows with q0·T1²: 450·8² = 28800 is in the last band, 450·10² = 45000 is past it.
         Assert.True(WindKesai("B", 450, 10) >= WindKesai("B", 450, 8))
+        ' Below 5 m the height factor keeps its 5 m value, 1.17 in open terrain A.
+        Assert.Equal(1.17, CDbl(Windfi("A", 2)))
+    End Sub
+
+    <Fact>
+    Public Sub AluminiumCriticalStressFollowsTheElasticLineUntilItsCurveMeetsIt()
+        ' B = 2AE/3 up to A = 0.0005, where the 5052 and 5A03 curves come within 1 MPa of it;
+        ' near A = 0.0001 they are negative.
+        For Each grade As String In {"5052-O", "5A03-O"}
+            Assert.Equal(2 * 0.0002 * 70000 / 3, CDbl(CalCrMat(0.0002, 70000, 20, grade)), 6)
+            Assert.InRange(CDbl(CalCrMat(0.0005, 70000, 20, grade)), 22, 24)
+        Next
     End Sub
 
     <Fact>
